@@ -31,15 +31,22 @@ Partial Class Form1
         '
         'Timer1
         '
+        Me.Timer1.Enabled = True
+        Me.Timer1.Interval = 1000
         '
         'Timer2
         '
+        Me.Timer2.Interval = 1000
         '
         'Timer3
         '
+        Me.Timer3.Enabled = True
+        Me.Timer3.Interval = 5000
         '
         'Timer4
         '
+        Me.Timer4.Enabled = True
+        Me.Timer4.Interval = 3000
     End Sub
 
     Friend WithEvents Timer2 As System.Windows.Forms.Timer
