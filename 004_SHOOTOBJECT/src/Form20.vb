@@ -169,5 +169,7 @@ Public Class form20
         Label2.Top = Me.Height - (0.5 * Me.Height) - Label1.Height
         Me.Cursor = cursor1
         level = InputBox("Enter level: ", "Level")
+        ' Mono leaves the focus, and so the keys, with the hidden button; the form takes them back.
+        Me.Focus()
     End Sub
 End Class
