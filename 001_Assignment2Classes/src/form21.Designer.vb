@@ -226,6 +226,7 @@ Partial Class form21
         'ImageList1
         '
         Me.ImageList1.ImageSize = New System.Drawing.Size(48, 48)
+        ' The art of the dice's faces is missing: these are blank placeholders.
         Me.ImageList1.Images.AddRange(New System.Drawing.Image() {New System.Drawing.Bitmap(48, 48), New System.Drawing.Bitmap(48, 48), New System.Drawing.Bitmap(48, 48), New System.Drawing.Bitmap(48, 48), New System.Drawing.Bitmap(48, 48), New System.Drawing.Bitmap(48, 48), New System.Drawing.Bitmap(48, 48)})
         '
         'Timer2
