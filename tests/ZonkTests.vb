@@ -76,9 +76,13 @@ Public Class ZonkTests
     End Sub
 
     <Fact>
-    Public Sub ARollWorthNothingDropsTheTurnsPointsAndPassesTheTurn()
+    Public Sub ARollWorthNothingFallsBackToTheBankedScoreAndPassesTheTurn()
         Play.Run(Of form21)(
             Sub(game)
+                Roll(game.Button1, 1, 1, 1, 2, 3, 4)
+                For turn = 1 To 5
+                    game.Button7.PerformClick()
+                Next
                 Roll(game.Button1, 1, 1, 1, 2, 3, 4)
                 Play.Click(game.Label1)
                 Roll(game.Button1, 2, 3, 4, 6, 3)
@@ -87,8 +91,9 @@ Public Class ZonkTests
                 Assert.Equal(Color.Transparent, game.Button1.BackColor)
                 Assert.Equal(80, game.Label1.Left)
                 Assert.Equal("0", TurnPoints(game))
+                Assert.Equal("300", game.Label15.Text)
                 game.Button7.PerformClick()
-                Assert.Equal("0", game.Label15.Text)
+                Assert.Equal("300", game.Label15.Text)
             End Sub)
     End Sub
 
