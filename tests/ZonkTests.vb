@@ -52,6 +52,23 @@ Public Class ZonkTests
     End Sub
 
     <Fact>
+    Public Sub EveryDieShowsEachFaceAboutOneTimeInSix()
+        Dim face As Integer
+        Dim counts(6) As Integer
+        Rnd(-1)
+        For turn = 1 To 1000
+            zonk.roll1(face) : counts(face) += 1
+            zonk.roll2(face) : counts(face) += 1
+            zonk.roll3(face) : counts(face) += 1
+            zonk.roll4(face) : counts(face) += 1
+            zonk.roll5(face) : counts(face) += 1
+            zonk.roll6(face) : counts(face) += 1
+        Next
+        Assert.Equal(0, counts(0))
+        Assert.All(counts.Skip(1), Sub(count) Assert.InRange(count, 850, 1150))
+    End Sub
+
+    <Fact>
     Public Sub ARollShowsTheDiceAndScoresThemAndTheTurnGoesOn()
         Play.Run(Of form21)(
             Sub(game)

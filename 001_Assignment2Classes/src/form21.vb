@@ -29,7 +29,7 @@ Public Class form21
         Application.Run(New form21)
     End Sub
 #End Region
-    Private Declare Function sndPlaySound Lib "winmm.dll" Alias "sndPlaySoundA" (ByVal lpszSoundName As String, ByVal uFlags As Long) As Long
+    Private Declare Function sndPlaySound Lib "winmm.dll" Alias "sndPlaySoundA" (ByVal lpszSoundName As String, ByVal uFlags As Integer) As Integer
     ''' <summary>
     ''' Number of dice still on the board when bottoms was ticked; passed to calculateroll.
     ''' </summary>

@@ -4,27 +4,27 @@
 ''' </summary>
 Friend Class zonk
     ''' <summary>
-    ''' Rnd returns a value from 0 up to but not including 1, so Rnd() * 5 + 1 lies from 1 up to 6.
-    ''' Assigning it to an Integer rounds to the nearest whole number, giving a face from 1 to 6.
+    ''' Rnd returns a value from 0 up to but not including 1, so Int(Rnd() * 6) is a whole number
+    ''' from 0 to 5, each as likely as the others, and adding 1 gives a face from 1 to 6.
     ''' roll2 to roll6 work the same way.
     ''' </summary>
     Public Shared Sub roll1(ByRef dice1 As Integer)
-        dice1 = Rnd() * 5 + 1
+        dice1 = Int(Rnd() * 6) + 1
     End Sub
     Public Shared Sub roll2(ByRef dice2 As Integer)
-        dice2 = Rnd() * 5 + 1
+        dice2 = Int(Rnd() * 6) + 1
     End Sub
     Public Shared Sub roll3(ByRef dice3 As Integer)
-        dice3 = Rnd() * 5 + 1
+        dice3 = Int(Rnd() * 6) + 1
     End Sub
     Public Shared Sub roll4(ByRef dice4 As Integer)
-        dice4 = Rnd() * 5 + 1
+        dice4 = Int(Rnd() * 6) + 1
     End Sub
     Public Shared Sub roll5(ByRef dice5 As Integer)
-        dice5 = Rnd() * 5 + 1
+        dice5 = Int(Rnd() * 6) + 1
     End Sub
     Public Shared Sub roll6(ByRef dice6 As Integer)
-        dice6 = Rnd() * 5 + 1
+        dice6 = Int(Rnd() * 6) + 1
     End Sub
     ''' <summary>
     ''' This adds the roll's points to playerscore rather than replacing it, so the caller must
