@@ -44,9 +44,9 @@ Public Class Form1
     End Sub
 
     ' allow program to open and close  cd tray
-    Declare Function mciSendString Lib "winmm.dll" Alias "mciSendStringA" (ByVal lpstrCommand As String, ByVal lpReturnString As String, ByVal uReturnLength As Integer, ByVal hwndCallback As Integer) As Long
+    Declare Function mciSendString Lib "winmm.dll" Alias "mciSendStringA" (ByVal lpstrCommand As String, ByVal lpReturnString As String, ByVal uReturnLength As Integer, ByVal hwndCallback As Integer) As Integer
     ' allow program to play wav file
-    Declare Function sndPlaySound Lib "winmm.dll" Alias "sndPlaySoundA" (ByVal lpszSoundName As String, ByVal uFlags As Long) As Long
+    Declare Function sndPlaySound Lib "winmm.dll" Alias "sndPlaySoundA" (ByVal lpszSoundName As String, ByVal uFlags As Integer) As Integer
     Dim x As Integer = 1
     Function OpenCDTray()
         Dim lReturn As Long
