@@ -21,6 +21,19 @@ Public Class ShootObjectTests
     End Sub
 
     <Fact>
+    Public Sub AnEmptyOrWrongLevelLeavesTheTargetsStill()
+        Play.Run(Of form20)(
+            Sub(game)
+                Dim start1 = game.Label1.Location
+                Play.KeyPress(game, "a"c)
+                Assert.Equal(start1, game.Label1.Location)
+                game.Button1.PerformClick()
+                Play.KeyPress(game, "z"c)
+                Assert.Equal(start1, game.Label1.Location)
+            End Sub, "", "abc")
+    End Sub
+
+    <Fact>
     Public Sub ATargetPushedPastTheEdgeLetsTheRunningPlayerWin()
         Play.Run(Of form20)(
             Sub(game)
@@ -96,6 +109,7 @@ Public Class ShootObjectTests
                     Play.Click(game)
                 Next
                 Play.Reply("3")
+                game.Left += 300
                 game.Button1.PerformClick()
                 Play.Messages.Clear()
                 Assert.Equal(Color.Red, game.Label1.BackColor)

@@ -142,17 +142,17 @@ Public Class form20
     Private Sub form20_Load(ByVal sender As System.Object, _
                             ByVal e As System.EventArgs) Handles MyBase.Load
 
-        ' For example, Width 300 and Left 13 gives 150 - 13 = 137; Label2 sits 32 pixels further
-        ' left, and both tops use Label1's height so they line up.
-        Label1.Left = (0.5 * Me.Width) - (Me.Left)
+        ' For example, Width 300 gives 150, wherever the form stands on the screen; Label2 sits 32
+        ' pixels further left, and both tops use Label1's height so they line up.
+        Label1.Left = (0.5 * Me.Width)
         Label1.Top = Me.Height - (0.5 * Me.Height) - Label1.Height
-        Label2.Left = (0.5 * Me.Width) - (Me.Left) - 32
+        Label2.Left = (0.5 * Me.Width) - 32
         Label2.Top = Me.Height - (0.5 * Me.Height) - Label1.Height
 
         Me.Cursor = cursor1
-        ' The text is converted to Integer, so empty, cancelled or non-numeric input throws; 0
-        ' leaves the targets still.
-        level = InputBox("To move the targets: use the a, s, x, and z keys! Enter level: ", "Level")
+        ' Val reads the number the text starts with, so empty, cancelled or non-numeric input gives 0,
+        ' which leaves the targets still.
+        level = Val(InputBox("To move the targets: use the a, s, x, and z keys! Enter level: ", "Level"))
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, _
@@ -163,12 +163,12 @@ Public Class form20
         count2 = 0
         Label1.BackColor = System.Drawing.Color.Red
         Label2.BackColor = System.Drawing.Color.Blue
-        Label1.Left = (0.5 * Me.Width) - (Me.Left)
+        Label1.Left = (0.5 * Me.Width)
         Label1.Top = Me.Height - (0.5 * Me.Height) - Label1.Height
-        Label2.Left = (0.5 * Me.Width) - (Me.Left) - 32
+        Label2.Left = (0.5 * Me.Width) - 32
         Label2.Top = Me.Height - (0.5 * Me.Height) - Label1.Height
         Me.Cursor = cursor1
-        level = InputBox("Enter level: ", "Level")
+        level = Val(InputBox("Enter level: ", "Level"))
         ' Mono leaves the focus, and so the keys, with the hidden button; the form takes them back.
         Me.Focus()
     End Sub
