@@ -32,121 +32,120 @@ Friend Class zonk
     ''' other ByRef arguments are only read.
     ''' </summary>
     Public Shared Sub calculateroll(ByRef dice1 As Integer, ByRef dice2 As Integer, ByRef dice3 As Integer, ByRef dice4 As Integer, ByRef dice5 As Integer, ByRef dice6 As Integer, ByRef playerscore As Integer, ByRef bottomscount As Integer, ByRef checkedbox As Integer)
-        Dim ua, ub, uc, ud, ue, uf As Integer
-        Dim a, b, c, d, e, f As Integer
-        ' a to f count the dice showing 1 to 6. Each die adds to at most one count, and a die
-        ' outside 1 to 6 adds to none.
+        Dim ones, twos, threes, fours, fives, sixes As Integer
+        ' ones to sixes count the dice showing 1 to 6. Each die adds to at most one count, and a
+        ' die outside 1 to 6 adds to none.
         If dice1 = 1 Then
-            a = a + 1
+            ones = ones + 1
         End If
         If dice2 = 1 Then
-            a = a + 1
+            ones = ones + 1
         End If
         If dice3 = 1 Then
-            a = a + 1
+            ones = ones + 1
         End If
         If dice4 = 1 Then
-            a = a + 1
+            ones = ones + 1
         End If
         If dice5 = 1 Then
-            a = a + 1
+            ones = ones + 1
         End If
         If dice6 = 1 Then
-            a = a + 1
+            ones = ones + 1
         End If
         If dice1 = 2 Then
-            b = b + 1
+            twos = twos + 1
         End If
         If dice2 = 2 Then
-            b = b + 1
+            twos = twos + 1
         End If
         If dice3 = 2 Then
-            b = b + 1
+            twos = twos + 1
         End If
         If dice4 = 2 Then
-            b = b + 1
+            twos = twos + 1
         End If
         If dice5 = 2 Then
-            b = b + 1
+            twos = twos + 1
         End If
         If dice6 = 2 Then
-            b = b + 1
+            twos = twos + 1
         End If
         If dice1 = 3 Then
-            c = c + 1
+            threes = threes + 1
         End If
         If dice2 = 3 Then
-            c = c + 1
+            threes = threes + 1
         End If
         If dice3 = 3 Then
-            c = c + 1
+            threes = threes + 1
         End If
         If dice4 = 3 Then
-            c = c + 1
+            threes = threes + 1
         End If
         If dice5 = 3 Then
-            c = c + 1
+            threes = threes + 1
         End If
         If dice6 = 3 Then
-            c = c + 1
+            threes = threes + 1
         End If
         If dice1 = 4 Then
-            d = d + 1
+            fours = fours + 1
         End If
         If dice2 = 4 Then
-            d = d + 1
+            fours = fours + 1
         End If
         If dice3 = 4 Then
-            d = d + 1
+            fours = fours + 1
         End If
         If dice4 = 4 Then
-            d = d + 1
+            fours = fours + 1
         End If
         If dice5 = 4 Then
-            d = d + 1
+            fours = fours + 1
         End If
         If dice6 = 4 Then
-            d = d + 1
+            fours = fours + 1
         End If
         If dice1 = 5 Then
-            e = e + 1
+            fives = fives + 1
         End If
         If dice2 = 5 Then
-            e = e + 1
+            fives = fives + 1
         End If
         If dice3 = 5 Then
-            e = e + 1
+            fives = fives + 1
         End If
         If dice4 = 5 Then
-            e = e + 1
+            fives = fives + 1
         End If
         If dice5 = 5 Then
-            e = e + 1
+            fives = fives + 1
         End If
         If dice6 = 5 Then
-            e = e + 1
+            fives = fives + 1
         End If
         If dice1 = 6 Then
-            f = f + 1
+            sixes = sixes + 1
         End If
         If dice2 = 6 Then
-            f = f + 1
+            sixes = sixes + 1
         End If
         If dice3 = 6 Then
-            f = f + 1
+            sixes = sixes + 1
         End If
         If dice4 = 6 Then
-            f = f + 1
+            sixes = sixes + 1
         End If
         If dice5 = 6 Then
-            f = f + 1
+            sixes = sixes + 1
         End If
         If dice6 = 6 Then
-            f = f + 1
+            sixes = sixes + 1
         End If
         ' Ones score 100 each up to five, and six ones jump to 800. Fives below score 50 and 100
         ' singly, then 500 from three upward.
-        Select Case a
+        Select Case ones
             Case 1
                 playerscore = playerscore + 100
             Case 2
@@ -162,7 +161,7 @@ Friend Class zonk
         End Select
         ' Twos, threes, fours and sixes score nothing below three of a kind. Each extra matching
         ' die doubles the score, so three fours give 400 and six fours give 3200.
-        Select Case b
+        Select Case twos
             Case 3
                 playerscore = playerscore + 200
             Case 4
@@ -173,7 +172,7 @@ Friend Class zonk
                 playerscore = playerscore + 1600
 
         End Select
-        Select Case c
+        Select Case threes
             Case 3
                 playerscore = playerscore + 300
             Case 4
@@ -183,7 +182,7 @@ Friend Class zonk
             Case 6
                 playerscore = playerscore + 2400
         End Select
-        Select Case d
+        Select Case fours
             Case 3
                 playerscore = playerscore + 400
             Case 4
@@ -193,7 +192,7 @@ Friend Class zonk
             Case 6
                 playerscore = playerscore + 3200
         End Select
-        Select Case e
+        Select Case fives
             Case 1
                 playerscore = playerscore + 50
             Case 2
@@ -207,7 +206,7 @@ Friend Class zonk
             Case 6
                 playerscore = playerscore + 4000
         End Select
-        Select Case f
+        Select Case sixes
             Case 3
                 playerscore = playerscore + 600
             Case 4
