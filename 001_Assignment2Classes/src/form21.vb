@@ -64,9 +64,8 @@ Public Class form21
     ''' the turn to player 2.
     ''' </summary>
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click 'player 1 roll
-        Dim soundfilepath As String = "C:\WINDOWS\cointabl.wav"
         ' Flag 1 is SND_ASYNC, so the sound plays without holding up the roll.
-        sndPlaySound(soundfilepath, 1)
+        sndPlaySound("C:\WINDOWS\cointabl.wav", 1)
         ' playerscore holds only this roll's points and is reset before calculateroll runs.
         playerscore = 0
         ' Restarts x, which Timer2 then advances on each tick.
@@ -344,8 +343,7 @@ Public Class form21
     ''' to player 3.
     ''' </summary>
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        Dim soundfilepath As String = "C:\WINDOWS\cointabl.wav"
-        sndPlaySound(soundfilepath, 1)
+        sndPlaySound("C:\WINDOWS\cointabl.wav", 1)
         x = 1
         playerscore = 0
         If chkroll1 = 0 Then zonk.roll1(dice1) Else dice1 = 0
@@ -586,8 +584,7 @@ Public Class form21
     ''' to player 4.
     ''' </summary>
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
-        Dim soundfilepath As String = "C:\WINDOWS\cointabl.wav"
-        sndPlaySound(soundfilepath, 1)
+        sndPlaySound("C:\WINDOWS\cointabl.wav", 1)
         playerscore = 0
         x = 1
         If chkroll1 = 0 Then zonk.roll1(dice1) Else dice1 = 0
@@ -823,8 +820,7 @@ Public Class form21
     ''' to player 5.
     ''' </summary>
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
-        Dim soundfilepath As String = "C:\WINDOWS\cointabl.wav"
-        sndPlaySound(soundfilepath, 1)
+        sndPlaySound("C:\WINDOWS\cointabl.wav", 1)
         playerscore = 0
         x = 1
         If chkroll1 = 0 Then zonk.roll1(dice1) Else dice1 = 0
@@ -1059,8 +1055,7 @@ Public Class form21
     ''' back to player 1, which closes the cycle.
     ''' </summary>
     Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
-        Dim soundfilepath As String = "C:\WINDOWS\cointabl.wav"
-        sndPlaySound(soundfilepath, 1)
+        sndPlaySound("C:\WINDOWS\cointabl.wav", 1)
         playerscore = 0
         x = 1
         If chkroll1 = 0 Then zonk.roll1(dice1) Else dice1 = 0
@@ -1469,9 +1464,7 @@ Public Class form21
     ''' copies the running scores into the labels and enables the next player's button.
     ''' </summary>
     Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
-        Dim bool As Boolean
         Dim players As Integer
-        bool = True
         ' The next turn starts from zero points and no saved dice.
         totalpts = 0
         playerscore = 0
@@ -1501,7 +1494,7 @@ Public Class form21
         ' the turn exactly one seat. In ascending order, the Button2 block would enable Button3,
         ' the Button3 block would then see it enabled and pass the turn on again, skipping a
         ' player.
-        If Button5.Enabled = bool Then
+        If Button5.Enabled Then
             players = 0
             players = players + 1
             Button1.Enabled = True
@@ -1513,7 +1506,7 @@ Public Class form21
             If player1score >= 5000 Or player2score >= 5000 Or player3score >= 5000 Or player4score >= 5000 Or _
             player5score >= 5000 Then Button5.Visible = False
         End If
-        If Button4.Enabled = bool Then
+        If Button4.Enabled Then
             Button5.Enabled = True
             Button5.BackColor = System.Drawing.Color.Gray
             Button4.Enabled = False
@@ -1521,7 +1514,7 @@ Public Class form21
             If player1score >= 5000 Or player2score >= 5000 Or player3score >= 5000 Or player4score >= 5000 Or _
             player5score >= 5000 Then Button4.Visible = False
         End If
-        If Button3.Enabled = bool Then
+        If Button3.Enabled Then
             Button4.Enabled = True
             Button4.BackColor = System.Drawing.Color.Gray
             Button3.Enabled = False
@@ -1529,7 +1522,7 @@ Public Class form21
             If player1score >= 5000 Or player2score >= 5000 Or player3score >= 5000 Or player4score >= 5000 Or _
             player5score >= 5000 Then Button3.Visible = False
         End If
-        If Button2.Enabled = bool Then
+        If Button2.Enabled Then
             Button3.Enabled = True
             Button3.BackColor = System.Drawing.Color.Gray
             Button2.Enabled = False
@@ -1569,7 +1562,7 @@ Public Class form21
         Else
             ' Reached only when the turn did not wrap from player 5, so an enabled Button1 here
             ' means player 1 is the one banking.
-            If Button1.Enabled = bool Then
+            If Button1.Enabled Then
 
                 Button1.Enabled = False
                 Button1.BackColor = System.Drawing.Color.Transparent
@@ -1621,11 +1614,9 @@ Public Class form21
     ''' four saved dice leave two on the board, so bottomscount is 2 and checkedbox is 1.
     ''' </summary>
     Sub calculatebottoms()
-        Dim checking As Boolean
-        checking = True
         ' Cleared first so that an unticked box passes 0 to calculateroll.
         bottomscount = 0
-        If CheckBox1.Checked = checking Then
+        If CheckBox1.Checked Then
             If Label1.Left < 256 Then bottomscount = bottomscount + 1
             If Label2.Left < 256 Then bottomscount = bottomscount + 1
             If Label3.Left < 256 Then bottomscount = bottomscount + 1
