@@ -20,14 +20,14 @@ Public Class Form1
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Visible = False
-        ' x starts at 1, so the sound plays only on the first Timer1 tick; later ticks only reopen
-        ' the tray.
-        If x = 1 Then
+        ' firstTick starts at 1, so the sound plays only on the first Timer1 tick; later ticks
+        ' only reopen the tray.
+        If firstTick = 1 Then
             ' Flag 1 plays the sound asynchronously, so the tick returns without waiting for it to
             ' end.
             sndPlaySound("C:\WINDOWS\pbrectrp.wav", 1)
         End If
-        x = 0
+        firstTick = 0
         OpenCDTray()
         Exit Sub
     End Sub
@@ -47,15 +47,13 @@ Public Class Form1
     Declare Function mciSendString Lib "winmm.dll" Alias "mciSendStringA" (ByVal lpstrCommand As String, ByVal lpReturnString As String, ByVal uReturnLength As Integer, ByVal hwndCallback As Integer) As Integer
     ' allow program to play wav file
     Declare Function sndPlaySound Lib "winmm.dll" Alias "sndPlaySoundA" (ByVal lpszSoundName As String, ByVal uFlags As Integer) As Integer
-    Dim x As Integer = 1
+    Dim firstTick As Integer = 1
     Function OpenCDTray()
-        Dim lReturn As Long
-        lReturn = mciSendString("set cdAudio door open", CStr(0), 0, 0)
+        mciSendString("set cdAudio door open", CStr(0), 0, 0)
         Exit Function
     End Function
     Function CloseCDTray()
-        Dim lReturn As Long
-        lReturn = mciSendString("set cdAudio door Closed", CStr(0), 0, 0)
+        mciSendString("set cdAudio door Closed", CStr(0), 0, 0)
         Exit Function
     End Function
 
