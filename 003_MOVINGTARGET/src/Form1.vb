@@ -154,58 +154,44 @@ Public Class Form1
         RadioButton1.Visible = True
         RadioButton2.Visible = True
         ' SET TARGET BACK ON YOUR SPINNING THINGY!
-        Dim Done As Integer
         ' Only hit targets have a negative Top. Adding back 500 undoes the hit offset and leaves
         ' targets that were never hit where they are.
         If Label7.Top < 0 Then
             Label7.Top = Label7.Top + 500
-            Done = Done + 1
         End If
         If Label8.Top < 0 Then
             Label8.Top = Label8.Top + 500
-            Done = Done + 1
         End If
         If Label9.Top < 0 Then
             Label9.Top = Label9.Top + 500
-            Done = Done + 1
         End If
         If Label10.Top < 0 Then
             Label10.Top = Label10.Top + 500
-            Done = Done + 1
         End If
         If Label11.Top < 0 Then
             Label11.Top = Label11.Top + 500
-            Done = Done + 1
         End If
         If Label12.Top < 0 Then
             Label12.Top = Label12.Top + 500
-            Done = Done + 1
         End If
         If Label13.Top < 0 Then
             Label13.Top = Label13.Top + 500
-            Done = Done + 1
         End If
         If Label14.Top < 0 Then
             Label14.Top = Label14.Top + 500
-            Done = Done + 1
         End If
         If Label15.Top < 0 Then
             Label15.Top = Label15.Top + 500
-            Done = Done + 1
         End If
         If Label16.Top < 0 Then
             Label16.Top = Label16.Top + 500
-            Done = Done + 1
         End If
         If Label17.Top < 0 Then
             Label17.Top = Label17.Top + 500
-            Done = Done + 1
         End If
         If Label18.Top < 0 Then
             Label18.Top = Label18.Top + 500
-            Done = Done + 1
         End If
-        Done = 0
         ' Make Start Button visible and stop button invisible.
         Button1.Visible = True
         Button2.Visible = False
@@ -224,17 +210,13 @@ Public Class Form1
     Private Sub Form1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseDown
         ' A click on a target goes to that label's own MouseDown, so this handler only sees misses
         ' on the form itself. While a round runs, each miss costs 5 points and one shot.
-        Dim a As Boolean
-        a = True
-        If Timer1.Enabled = a Then
+        If Timer1.Enabled Then
             Points = Points - 5
             Label20.Text = Points
 
-            Dim lpszSoundName As String
-            lpszSoundName = "C:\WINDOWS\Laser.wav"
             ' Flag 1 is SND_ASYNC, so the sound plays in the background and the click handler
             ' returns at once.
-            sndPlaySound(lpszSoundName, 1)
+            sndPlaySound("C:\WINDOWS\Laser.wav", 1)
 
             Shots = Shots + 1
             Label21.Text = 25 - Shots
@@ -253,16 +235,12 @@ Public Class Form1
 
     'If hit label7, make it magically disappear! 
     Private Sub Label7_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label7.MouseDown
-        Dim a As Boolean
-        a = True
-        If Timer1.Enabled = a Then
+        If Timer1.Enabled Then
             ' Moving the target 500 up takes it out of view and out of reach of more clicks. It
             ' also marks it as hit for Done and for the reset in Button2_Click.
             Label7.Top = Label7.Top - 500
-            Dim lpszSoundName As String
-            lpszSoundName = "C:\WINDOWS\EXPLODE.wav"
-            sndPlaySound(lpszSoundName, 1)
-            If Timer1.Enabled = a Then
+            sndPlaySound("C:\WINDOWS\EXPLODE.wav", 1)
+            If Timer1.Enabled Then
                 Points = Points + 10
                 Label20.Text = Points
             End If
@@ -283,14 +261,10 @@ Public Class Form1
 
     'If hit label9, make it magically disappear! 
     Private Sub Label9_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label9.MouseDown
-        Dim a As Boolean
-        a = True
-        If Timer1.Enabled = a Then
+        If Timer1.Enabled Then
             Label9.Top = Label9.Top - 500
-            Dim lpszSoundName As String
-            lpszSoundName = "C:\WINDOWS\EXPLODE.wav"
-            sndPlaySound(lpszSoundName, 1)
-            If Timer1.Enabled = a Then
+            sndPlaySound("C:\WINDOWS\EXPLODE.wav", 1)
+            If Timer1.Enabled Then
                 Points = Points + 10
                 Label20.Text = Points
             End If
@@ -307,14 +281,10 @@ Public Class Form1
     End Sub
     'If hit label12, make it magically disappear! 
     Private Sub Label12_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label12.MouseDown
-        Dim a As Boolean
-        a = True
-        If Timer1.Enabled = a Then
+        If Timer1.Enabled Then
             Label12.Top = Label12.Top - 500
-            Dim lpszSoundName As String
-            lpszSoundName = "C:\WINDOWS\EXPLODE.wav"
-            sndPlaySound(lpszSoundName, 1)
-            If Timer1.Enabled = a Then
+            sndPlaySound("C:\WINDOWS\EXPLODE.wav", 1)
+            If Timer1.Enabled Then
                 Points = Points + 10
                 Label20.Text = Points
             End If
@@ -331,14 +301,10 @@ Public Class Form1
     End Sub
     'If hit label14, make it magically disappear! 
     Private Sub Label14_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label14.MouseDown
-        Dim a As Boolean
-        a = True
-        If Timer1.Enabled = a Then
+        If Timer1.Enabled Then
             Label14.Top = Label14.Top - 500
-            Dim lpszSoundName As String
-            lpszSoundName = "C:\WINDOWS\EXPLODE.wav"
-            sndPlaySound(lpszSoundName, 1)
-            If Timer1.Enabled = a Then
+            sndPlaySound("C:\WINDOWS\EXPLODE.wav", 1)
+            If Timer1.Enabled Then
                 Points = Points + 10
                 Label20.Text = Points
             End If
@@ -355,14 +321,10 @@ Public Class Form1
     End Sub
     'If hit label17, make it magically disappear! 
     Private Sub Label17_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label17.MouseDown
-        Dim a As Boolean
-        a = True
-        If Timer1.Enabled = a Then
+        If Timer1.Enabled Then
             Label17.Top = Label17.Top - 500
-            Dim lpszSoundName As String
-            lpszSoundName = "C:\WINDOWS\EXPLODE.wav"
-            sndPlaySound(lpszSoundName, 1)
-            If Timer1.Enabled = a Then
+            sndPlaySound("C:\WINDOWS\EXPLODE.wav", 1)
+            If Timer1.Enabled Then
                 Points = Points + 10
                 Label20.Text = Points
             End If
@@ -379,14 +341,10 @@ Public Class Form1
     End Sub
     'If hit label18, make it magically disappear! 
     Private Sub Label18_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label18.MouseDown
-        Dim a As Boolean
-        a = True
-        If Timer1.Enabled = a Then
+        If Timer1.Enabled Then
             Label18.Top = Label18.Top - 500
-            Dim lpszSoundName As String
-            lpszSoundName = "C:\WINDOWS\EXPLODE.wav"
-            sndPlaySound(lpszSoundName, 1)
-            If Timer1.Enabled = a Then
+            sndPlaySound("C:\WINDOWS\EXPLODE.wav", 1)
+            If Timer1.Enabled Then
                 Points = Points + 10
                 Label20.Text = Points
             End If
@@ -404,14 +362,10 @@ Public Class Form1
     ' Special Targets = 25 points!!!!
     'If hit label10, make it magically disappear! 
     Private Sub Label10_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label10.MouseDown
-        Dim a As Boolean
-        a = True
-        If Timer1.Enabled = a Then
+        If Timer1.Enabled Then
             Label10.Top = Label10.Top - 500
-            Dim lpszSoundName As String
-            lpszSoundName = "C:\WINDOWS\EXPLODE.wav"
-            sndPlaySound(lpszSoundName, 1)
-            If Timer1.Enabled = a Then
+            sndPlaySound("C:\WINDOWS\EXPLODE.wav", 1)
+            If Timer1.Enabled Then
                 ' Special targets are worth 25 points, against 10 for the plain ones.
                 Points = Points + 25
                 Label20.Text = Points
@@ -429,14 +383,10 @@ Public Class Form1
     End Sub
     'If hit label11, make it magically disappear! 
     Private Sub Label11_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label11.MouseDown
-        Dim a As Boolean
-        a = True
-        If Timer1.Enabled = a Then
+        If Timer1.Enabled Then
             Label11.Top = Label11.Top - 500
-            Dim lpszSoundName As String
-            lpszSoundName = "C:\WINDOWS\EXPLODE.wav"
-            sndPlaySound(lpszSoundName, 1)
-            If Timer1.Enabled = a Then
+            sndPlaySound("C:\WINDOWS\EXPLODE.wav", 1)
+            If Timer1.Enabled Then
                 Points = Points + 25
                 Label20.Text = Points
             End If
@@ -453,14 +403,10 @@ Public Class Form1
     End Sub
     'If hit label16, make it magically disappear! 
     Private Sub Label16_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label16.MouseDown
-        Dim a As Boolean
-        a = True
-        If Timer1.Enabled = a Then
+        If Timer1.Enabled Then
             Label16.Top = Label16.Top - 500
-            Dim lpszSoundName As String
-            lpszSoundName = "C:\WINDOWS\EXPLODE.wav"
-            sndPlaySound(lpszSoundName, 1)
-            If Timer1.Enabled = a Then
+            sndPlaySound("C:\WINDOWS\EXPLODE.wav", 1)
+            If Timer1.Enabled Then
                 Points = Points + 25
                 Label20.Text = Points
             End If
@@ -478,14 +424,10 @@ Public Class Form1
 
     ' POWER-UP TARGETS = 50 POINTS!!!
     Private Sub Label8_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label8.MouseDown
-        Dim a As Boolean
-        a = True
-        If Timer1.Enabled = a Then
+        If Timer1.Enabled Then
             Label8.Top = Label8.Top - 500
-            Dim lpszSoundName As String
-            lpszSoundName = "C:\WINDOWS\EXPLODE.wav"
-            sndPlaySound(lpszSoundName, 1)
-            If Timer1.Enabled = a Then
+            sndPlaySound("C:\WINDOWS\EXPLODE.wav", 1)
+            If Timer1.Enabled Then
                 ' Power-up targets give the most points and also move fastest.
                 Points = Points + 50
                 Label20.Text = Points
@@ -503,14 +445,10 @@ Public Class Form1
     End Sub
     'If hit label13, make it magically disappear! 
     Private Sub Label13_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label13.MouseDown
-        Dim a As Boolean
-        a = True
-        If Timer1.Enabled = a Then
+        If Timer1.Enabled Then
             Label13.Top = Label13.Top - 500
-            Dim lpszSoundName As String
-            lpszSoundName = "C:\WINDOWS\EXPLODE.wav"
-            sndPlaySound(lpszSoundName, 1)
-            If Timer1.Enabled = a Then
+            sndPlaySound("C:\WINDOWS\EXPLODE.wav", 1)
+            If Timer1.Enabled Then
                 Points = Points + 50
                 Label20.Text = Points
             End If
@@ -527,14 +465,10 @@ Public Class Form1
     End Sub
     'If hit label15, make it magically disappear! 
     Private Sub Label15_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label15.MouseDown
-        Dim a As Boolean
-        a = True
-        If Timer1.Enabled = a Then
+        If Timer1.Enabled Then
             Label15.Top = Label15.Top - 500
-            Dim lpszSoundName As String
-            lpszSoundName = "C:\WINDOWS\EXPLODE.wav"
-            sndPlaySound(lpszSoundName, 1)
-            If Timer1.Enabled = a Then
+            sndPlaySound("C:\WINDOWS\EXPLODE.wav", 1)
+            If Timer1.Enabled Then
                 Points = Points + 50
                 Label20.Text = Points
             End If
@@ -551,17 +485,13 @@ Public Class Form1
     End Sub
     ' Change Level of level for level  duh!  1 = easy 2 = hard
     Private Sub RadioButton1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton1.CheckedChanged
-        Dim a As Boolean
-        a = True
-        If RadioButton1.Checked = a Then
+        If RadioButton1.Checked Then
             level = 1
         End If
     End Sub
 
     Private Sub RadioButton2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton2.CheckedChanged
-        Dim a As Boolean
-        a = True
-        If RadioButton2.Checked = a Then
+        If RadioButton2.Checked Then
             level = 2
         End If
     End Sub
