@@ -21,9 +21,7 @@ Public Class form20
     Dim cursor1 As New System.Windows.Forms.Cursor("C:\WINDOWS\Bullseye.cur")
     Dim count1, count2, shots, level As Integer
     Sub hit(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label1.Click, Label1.DoubleClick, Label2.Click, Label2.DoubleClick
-        Dim soundname As String
-        soundname = "C:\WINDOWS\EXPLODE.wav"
-        sndPlaySound(soundname, &H1)
+        sndPlaySound("C:\WINDOWS\EXPLODE.wav", &H1)
     End Sub
 
     Private Sub Label2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label2.Click
@@ -111,9 +109,7 @@ Public Class form20
         ' Clicks on a label go to that label, not the form, so hits never count toward the 15-shot
         ' limit.
         shots = shots + 1
-        Dim soundname As String
-        soundname = "C:\WINDOWS\LASER.wav"
-        sndPlaySound(soundname, &H1)
+        sndPlaySound("C:\WINDOWS\LASER.wav", &H1)
         ' The test is for equality, so the limit is announced once, and later clicks keep counting
         ' without another message.
         If shots = 15 Then
