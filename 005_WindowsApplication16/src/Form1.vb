@@ -3,7 +3,7 @@ Public Class Form1
     ''' <summary>
     ''' These hold the names for horses 1 to 4. They are only set when the checkbox is ticked.
     ''' </summary>
-    Dim w, x, y, z As String
+    Dim name1, name2, name3, name4 As String
 
     Public Sub New()
         MyBase.New()
@@ -30,7 +30,7 @@ Public Class Form1
         ' Rnd is below 1, so player is 1 to 4 and distance is 0 to 9. A step of 0 leaves that
         ' horse where it is.
         player = Int(Rnd() * 4) + 1
-        distance = Int(Rnd() * 10) + 0
+        distance = Int(Rnd() * 10)
 
         Select Case player
             Case 1
@@ -49,7 +49,6 @@ Public Class Form1
     End Sub
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        Dim secondary As Boolean = True
         MovePlayer()
 
         ' The finish window runs from 705 to 715. A horse moves at most 9 pixels per tick, so it
@@ -61,10 +60,9 @@ Public Class Form1
             If Label1.Left > Label2.Left Then
                 If Label1.Left > Label3.Left Then
                     If Label1.Left > Label4.Left Then
-                        ' secondary is always True, so this tests whether the name box is ticked.
-                        If CheckBox1.Checked = secondary Then
+                        If CheckBox1.Checked Then
 
-                            Label5.Text = UCase(w) & " WINS"
+                            Label5.Text = UCase(name1) & " WINS"
                             restart()
                         ElseIf CheckBox1.Checked = False Then
 
@@ -79,9 +77,9 @@ Public Class Form1
             If Label2.Left > Label1.Left Then
                 If Label2.Left > Label3.Left Then
                     If Label2.Left > Label4.Left Then
-                        If CheckBox1.Checked = secondary Then
+                        If CheckBox1.Checked Then
 
-                            Label5.Text = UCase(x) & " WINS"
+                            Label5.Text = UCase(name2) & " WINS"
                             restart()
                         ElseIf CheckBox1.Checked = False Then
 
@@ -96,9 +94,9 @@ Public Class Form1
             If Label3.Left > Label1.Left Then
                 If Label3.Left > Label2.Left Then
                     If Label3.Left > Label4.Left Then
-                        If CheckBox1.Checked = secondary Then
+                        If CheckBox1.Checked Then
 
-                            Label5.Text = UCase(y) & " WINS"
+                            Label5.Text = UCase(name3) & " WINS"
                             restart()
                         ElseIf CheckBox1.Checked = False Then
 
@@ -113,9 +111,9 @@ Public Class Form1
             If Label4.Left > Label1.Left Then
                 If Label4.Left > Label2.Left Then
                     If Label4.Left > Label3.Left Then
-                        If CheckBox1.Checked = secondary Then
+                        If CheckBox1.Checked Then
 
-                            Label5.Text = UCase(z) & " WINS"
+                            Label5.Text = UCase(name4) & " WINS"
                             restart()
                         ElseIf CheckBox1.Checked = False Then
 
@@ -147,17 +145,16 @@ Public Class Form1
         restart()
     End Sub
     Private Sub CheckBox1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox1.CheckedChanged
-        Dim secondary As Boolean = True
-        If CheckBox1.Checked = secondary Then
-            w = InputBox("Enter name for horse #1: ", "HORSE #1")
-            x = InputBox("Enter name for horse #2: ", "HORSE #2")
-            y = InputBox("Enter name for horse #3: ", "HORSE #3")
-            z = InputBox("Enter name for horse #4: ", "HORSE #4")
+        If CheckBox1.Checked Then
+            name1 = InputBox("Enter name for horse #1: ", "HORSE #1")
+            name2 = InputBox("Enter name for horse #2: ", "HORSE #2")
+            name3 = InputBox("Enter name for horse #3: ", "HORSE #3")
+            name4 = InputBox("Enter name for horse #4: ", "HORSE #4")
 
-            Label1.Text = w
-            Label2.Text = x
-            Label3.Text = y
-            Label4.Text = z
+            Label1.Text = name1
+            Label2.Text = name2
+            Label3.Text = name3
+            Label4.Text = name4
         ElseIf CheckBox1.Checked = False Then
 
             Label1.Text = "HORSE #1"
