@@ -5,14 +5,14 @@
 #include <stdio.h>
 
 /* Plays a .wav file; TRUE means it played. */
-long sndPlaySoundA(const char *sound, long flags)
+int sndPlaySoundA(const char *sound, int flags)
 {
     fprintf(stderr, "sndPlaySound %s\n", sound);
     return 1;
 }
 
 /* Sends a command string to a media device; 0 means the device took it. */
-long mciSendStringA(const char *command, char *answer, int answerLength, long window)
+int mciSendStringA(const char *command, char *answer, int answerLength, int window)
 {
     fprintf(stderr, "mciSendString %s\n", command);
     return 0;
